@@ -1,0 +1,109 @@
+Imports System.IO
+Imports System.Net
+
+Namespace Sownloader
+Public Class welcome
+    Private currentversion_DownloadString_Client As New WebClient
+    Private Version As String = Application.ProductVersion
+    Private iniPath As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "Sownloader/config.ini")
+    Private inidatei As New INIDatei
+
+    Private Sub welcome_Load(sender As Object, e As EventArgs) Handles Me.Load
+        ' The settings file lives in this folder, so it must exist before version values are
+        ' written.
+        If Not Directory.Exists(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "Sownloader")) Then
+            Directory.CreateDirectory(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "Sownloader"))
+        End If
+        lblVersion.Text = Application.ProductVersion
+
+        DownloadVersionString()
+
+    End Sub
+
+    Private Sub DownloadVersionString()
+        If Not currentversion_DownloadString_Client.IsBusy Then
+            Using WC As New WebClient
+                WC.Proxy = Nothing
+                Try
+                    WC.Headers("User-Agent") = "Mozilla/4.0"
+                    WC.DownloadStringAsync(New Uri("http://updates.example/version.txt"))
+                    AddHandler WC.DownloadStringCompleted, AddressOf currentversion_DownloadString_Client_DownloadCompleted
+                Catch ex As Exception
+                End Try
+            End Using
+        Else
+        End If
+    End Sub
+
+    Private Sub currentversion_DownloadString_Client_DownloadCompleted(ByVal sender As Object, ByVal e As System.Net.DownloadStringCompletedEventArgs)
+        ' On a failed download the timer is never enabled, so the main window does not open from
+        ' here.
+        If Not e.Error Is Nothing Then
+        Else
+            lblStatus.Text = "Updating version information..."
+            inidatei.Pfad = iniPath
+            inidatei.WertSchreiben("Information", "version", Version)
+            inidatei.WertSchreiben("Information", "latestVersion", e.Result)
+
+            If Not File.Exists(Path.Combine(Application.StartupPath, "Supdater.exe")) Then
+                Dim data As Object = My.Resources.Supdater
+                File.WriteAllBytes(Path.Combine(Application.StartupPath, "Supdater.zip"), data)
+                Try
+                    lblStatus.Text = "Extract updater..."
+                    Dim newZip As New ClassUnzip(Path.Combine(Application.StartupPath, "Supdater.zip"), Application.StartupPath)
+                    AddHandler newZip.UnzipFinishd, AddressOf Unziped
+                    newZip.UnzipNow()
+                Catch ex As Exception
+                End Try
+            Else
+                Dim Sownloader As String = Path.Combine(Application.StartupPath, "Supdater.exe")
+                Dim datei As FileVersionInfo = FileVersionInfo.GetVersionInfo(Sownloader)
+                Dim productversion As String = datei.ProductVersion
+
+                Dim updaterVersion As System.Version = Nothing
+                ' The bundled updater is written again when its product version cannot be parsed
+                ' or is below 1.0.0.
+                If Not System.Version.TryParse(productversion, updaterVersion) OrElse updaterVersion < New System.Version(1, 0, 0) Then
+                    lblStatus.Text = "Updating updater..."
+                    Dim data As Object = My.Resources.Supdater
+                    File.WriteAllBytes(Path.Combine(Application.StartupPath, "Supdater.zip"), data)
+                    Dim newZip As New ClassUnzip(Path.Combine(Application.StartupPath, "Supdater.zip"), Application.StartupPath)
+                    AddHandler newZip.UnzipFinishd, AddressOf Unziped
+                    newZip.UnzipNow()
+                End If
+            End If
+
+            lblStatus.Text = "Loading..."
+            ' Versions are compared as whole numbers with the dots removed, e.g. "3.0.2" becomes
+            ' 302 and "3.1.0" becomes 310. Both strings must hold only digits and dots, or CInt
+            ' throws.
+            If CInt(Version.Replace(".", "")) < CInt(e.Result.Replace(".", "")) Then
+                Dim skipVersion As String = inidatei.WertLesen("Information", "skipVersion", "", 1024).Replace(".", "")
+                ' An empty skipVersion means no release was skipped; otherwise it is compared in
+                ' the same dot-free form.
+                If skipVersion <> "" AndAlso CInt(e.Result.Replace(".", "")) = CInt(skipVersion) Then
+                    ' Every branch starts the timer, so the main window opens 2000 ms later.
+                    TimerLoad.Enabled = True
+                Else
+                    Process.Start(Path.Combine(Application.StartupPath, "Supdater.exe"))
+                    TimerLoad.Enabled = True
+                End If
+            Else
+                TimerLoad.Enabled = True
+            End If
+        End If
+    End Sub
+
+    Private Sub TimerLoad_Tick(sender As Object, e As EventArgs) Handles TimerLoad.Tick
+        Me.Hide()
+        My.Forms.Sownloader.Show()
+    End Sub
+
+    Private Sub Unziped()
+        ' The zip is only a temporary copy of the embedded resource, so it is removed once
+        ' extraction has finished.
+        File.Delete(Path.Combine(Application.StartupPath, "Supdater.zip"))
+        TimerLoad.Enabled = True
+    End Sub
+End Class
+End Namespace

@@ -1,0 +1,16 @@
+''' <summary>
+''' Core namespace of Sownloader
+''' </summary>
+Namespace SownloaderCoreEngine
+#If Not Release Then
+#Region "Variables"
+#End Region
+
+#Region "Interfaces"
+#End Region
+
+#Region "Engine"
+
+#End Region
+#End If
+End Namespace
