@@ -176,6 +176,24 @@ Public Class Sownloader
         End Try
     End Function
 
+    ''' <summary>
+    ''' Sets the cover that Web2 saved beside the exe as the picture of the downloaded file, which
+    ''' Convert then reads.
+    ''' </summary>
+    Public Function SetCover() As Boolean
+        Try
+            Dim mediaFile As TagLib.File = TagLib.File.Create(ListView1.Items(0).SubItems(3).Text)
+            mediaFile.Tag.Pictures = New TagLib.IPicture() {New TagLib.Picture(Path.Combine(Application.StartupPath, "sownloader_cover.jpg"))}
+            mediaFile.Save()
+            mediaFile.Dispose()
+            Return True
+        Catch ex As Exception
+            Dim writetext As String = "Cover error:" & vbNewLine & ex.Message & "--" & DateTime.Now & vbNewLine
+            My.Computer.FileSystem.WriteAllText(logpfad, writetext, True)
+            Return False
+        End Try
+    End Function
+
     Private Sub btnDownloadFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDownloadFile.Click
 
         ' Same file as inipfad; Windows accepts either path separator.

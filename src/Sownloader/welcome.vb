@@ -26,7 +26,9 @@ Public Class welcome
                 WC.Proxy = Nothing
                 Try
                     WC.Headers("User-Agent") = "Mozilla/4.0"
-                    WC.DownloadStringAsync(New Uri("http://updates.example/version.txt"))
+                    ' The server's address is a setting in config.ini, with the release address as default.
+                    inidatei.Pfad = iniPath
+                    WC.DownloadStringAsync(New Uri(inidatei.WertLesen("Information", "updateUrl", "http://updates.example/version.txt", 1024)))
                     AddHandler WC.DownloadStringCompleted, AddressOf currentversion_DownloadString_Client_DownloadCompleted
                 Catch ex As Exception
                 End Try
