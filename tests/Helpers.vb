@@ -16,6 +16,25 @@ Public Module Helpers
         Return If(File.Exists(IniPath), File.ReadAllText(IniPath), "")
     End Function
 
+    ''' <summary>Runs the action and waits until the browser pane has loaded the page at url.</summary>
+    Public Sub Loads(ByVal main As Sownloader.Sownloader, ByVal url As String, ByVal action As Action)
+        Dim done As Boolean = False
+        Dim handler As WebBrowserDocumentCompletedEventHandler = Sub(s, e) done = True
+        AddHandler main.WebBrowser.DocumentCompleted, handler
+        action()
+        Assert.True(WaitFor(Function() done), "no page loaded")
+        RemoveHandler main.WebBrowser.DocumentCompleted, handler
+        Assert.Equal(url, main.enter_url.Text)
+    End Sub
+
+    ''' <summary>Opens the main window on this default page, as the start-up screen does.</summary>
+    Public Function OpenMain(ByVal page As String) As Sownloader.Sownloader
+        FreshConfig("[Settings]", "default_page=" & page)
+        Dim main As Sownloader.Sownloader = My.MyProject.Forms.Sownloader
+        Loads(main, page, AddressOf main.Show)
+        Return main
+    End Function
+
     Public Function WaitFor(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Integer = 20) As Boolean
         Dim ende As Date = Date.Now.AddSeconds(seconds)
         While Not condition()
@@ -26,3 +45,14 @@ Public Module Helpers
         Return True
     End Function
 End Module
+
+''' <summary>Tests that open windows close them all afterwards.</summary>
+Public MustInherit Class FormTest
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each f As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form)())
+            f.Dispose()
+        Next
+    End Sub
+End Class

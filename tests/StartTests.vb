@@ -2,7 +2,7 @@ Imports Sownloader
 
 ' J1, J2, J10: from the start-up screen to the main window, and out again.
 Public Class StartTests
-    Implements IDisposable
+    Inherits FormTest
 
     Private ReadOnly Updater As String = Path.Combine(Application.StartupPath, "Supdater.exe")
     Private ReadOnly UpdaterLog As String = Path.Combine(Application.StartupPath, "supdater.log")
@@ -11,12 +11,6 @@ Public Class StartTests
         File.Delete(UpdaterLog)
         File.Delete(Updater)
         File.Delete(LogPath)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        For Each f As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form)())
-            f.Dispose()
-        Next
     End Sub
 
     Private Function Start() As welcome

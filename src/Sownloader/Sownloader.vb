@@ -402,6 +402,9 @@ Public Class Sownloader
             .ScriptErrorsSuppressed = True
         End With
 
+        ' Mono's toolbar loses the designer's width of the address box, so it is set again here.
+        enter_url.Size = New System.Drawing.Size(725, 27)
+
         btnBackward.Enabled = False
         btnForward.Enabled = False
         BackToolStripMenuItem.Enabled = False
