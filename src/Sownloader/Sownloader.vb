@@ -42,14 +42,14 @@ Public Class Sownloader
                 .Proxy = Nothing
                 Dim Uri2 = New Uri(ListView1.Items(0).SubItems(2).Text)
                 ' Every queue item writes its cover to this same fixed file, overwriting the
-                ' previous one. This download runs alongside the media download and nothing here
-                ' waits for it to finish.
+                ' previous one. This download runs alongside the media download; SetCover waits
+                ' for it to finish.
                 Dim local_file As String = Path.Combine(Application.StartupPath, "sownloader_cover.jpg")
                 .DownloadFileAsync(Uri2, local_file)
             End With
 
             'logging
-            Dim writetext2 As String = "Started cover download: " & ListView1.Items(0).SubItems(2).Text & " to " & Path.Combine(Application.StartupPath, " sownloader_cover.jpg") & " -- " & DateTime.Now & vbNewLine
+            Dim writetext2 As String = "Started cover download: " & ListView1.Items(0).SubItems(2).Text & " to " & Path.Combine(Application.StartupPath, "sownloader_cover.jpg") & " -- " & DateTime.Now & vbNewLine
             My.Computer.FileSystem.WriteAllText(logpfad, writetext2, True)
         End If
 
@@ -140,6 +140,7 @@ Public Class Sownloader
                 .StartInfo.RedirectStandardOutput = True
                 Dim original As String = ListView1.Items(0).SubItems(3).Text
                 Dim converted As String = ListView1.Items(0).Text
+                My.Settings.SuggestedFile = converted
                 ' An .mp4 name gets a plain ffmpeg call that infers the output format from the
                 ' extension. Anything else is encoded to MP3 at 160000 bit/s with libmp3lame.
                 If (Strings.Right(My.Settings.SuggestedFile, 4) = ".mp4") Then
@@ -182,6 +183,9 @@ Public Class Sownloader
     ''' </summary>
     Public Function SetCover() As Boolean
         Try
+            While Web2.IsBusy
+                Application.DoEvents()
+            End While
             Dim mediaFile As TagLib.File = TagLib.File.Create(ListView1.Items(0).SubItems(3).Text)
             mediaFile.Tag.Pictures = New TagLib.IPicture() {New TagLib.Picture(Path.Combine(Application.StartupPath, "sownloader_cover.jpg"))}
             mediaFile.Save()
