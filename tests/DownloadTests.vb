@@ -75,6 +75,7 @@ Public Class DownloadTests
         Assert.Equal("mp3" & vbLf & "160000", Probe(saved, "stream=codec_name,bit_rate -select_streams a"))
         Assert.True(HasCover(saved))
         Assert.False(File.Exists(Path.Combine(Music, "other.m4a")))
+        Assert.True(main.btnRemoveListItem.Enabled And main.btnGet_url.Enabled And main.enter_url.Enabled)
     End Sub
 
     <Fact>

@@ -111,6 +111,7 @@ Public Class Sownloader
                         btnDownloadFile.Enabled = True
                         btnGet_url.Enabled = True
                         btnRemoveListItem.Enabled = True
+                        enter_url.Enabled = True
                     End If
                 End If
 
