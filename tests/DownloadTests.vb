@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports Sownloader
 
 ' J8, J9: the queue, the download with its cover, and the conversion with ffmpeg.
@@ -15,22 +14,8 @@ Public Class DownloadTests
         Return main
     End Function
 
-    ''' <summary>Answers the save dialog that the click opens with this file name and type.</summary>
     Private Sub Save(ByVal main As Sownloader.Sownloader, ByVal click As Action, ByVal name As String, Optional ByVal type As Integer = 1)
-        Dim timer As New Timer With {.Interval = 300}
-        AddHandler timer.Tick,
-            Sub()
-                Dim field = Function(n As String) GetType(FileDialog).GetField(n, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(main.SaveFile)
-                If Not CType(field("openSaveButton"), Button).Visible Then Exit Sub
-                timer.Stop()
-                Assert.Equal(Music, main.SaveFile.InitialDirectory)
-                CType(field("fileTypeComboBox"), ComboBox).SelectedIndex = type - 1
-                CType(field("fileNameComboBox"), ComboBox).Text = Path.Combine(Music, name)
-                CType(field("openSaveButton"), Button).PerformClick()
-            End Sub
-        timer.Start()
-        click()
-        timer.Dispose()
+        Answer(main.SaveFile, click, Path.Combine(Music, name), type, Music)
     End Sub
 
     Private Function Probe(ByVal file As String, ByVal entries As String) As String

@@ -35,6 +35,24 @@ Public Module Helpers
         Return main
     End Function
 
+    ''' <summary>Answers the file dialog that the click opens with this file and type.</summary>
+    Public Sub Answer(ByVal dialog As FileDialog, ByVal click As Action, ByVal file As String, Optional ByVal type As Integer = 1, Optional ByVal folder As String = Nothing)
+        Dim timer As New Timer With {.Interval = 300}
+        AddHandler timer.Tick,
+            Sub()
+                Dim field = Function(n As String) GetType(FileDialog).GetField(n, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dialog)
+                If Not CType(field("openSaveButton"), Button).Visible Then Exit Sub
+                timer.Stop()
+                If folder IsNot Nothing Then Assert.Equal(folder, dialog.InitialDirectory)
+                CType(field("fileTypeComboBox"), ComboBox).SelectedIndex = type - 1
+                CType(field("fileNameComboBox"), ComboBox).Text = file
+                CType(field("openSaveButton"), Button).PerformClick()
+            End Sub
+        timer.Start()
+        click()
+        timer.Dispose()
+    End Sub
+
     Public Function WaitFor(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Integer = 20) As Boolean
         Dim ende As Date = Date.Now.AddSeconds(seconds)
         While Not condition()
