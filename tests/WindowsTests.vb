@@ -108,12 +108,11 @@ Public Class WindowsTests
         Assert.Equal("3.0.2", about.lblVersion.Text)
         Assert.Equal(main.WebBrowser.ProductName & main.WebBrowser.ProductVersion, about.lblIEEngine.Text)
         Dim click = GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance)
-        For Each link As LinkLabel In {about.llblWebsite, about.LinkLabel1, about.llbl_twitter}
-            click.Invoke(link, {New LinkLabelLinkClickedEventArgs(link.Links(0))})
+        For Each pair In {Tuple.Create(about.llblWebsite, "http://www.sample-music.example"), Tuple.Create(about.LinkLabel1, "mailto:support@sample-music.example"),
+                          Tuple.Create(about.llbl_twitter, "https://twitter.com/MagicPianoApp")}
+            click.Invoke(pair.Item1, {New LinkLabelLinkClickedEventArgs(pair.Item1.Links(0))})
+            Reached("open: " & pair.Item2)
         Next
-        Reached("open: http://www.sample-music.example")
-        Reached("open: mailto:support@sample-music.example")
-        Reached("open: https://twitter.com/MagicPianoApp")
         about.btnClose.PerformClick()
         Assert.False(about.Visible)
     End Sub
