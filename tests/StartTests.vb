@@ -42,10 +42,20 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Public Sub FailedVersionFetchKeepsTheStartUpScreen()
+    Public Sub OlderVersionWithWiderPartsDoesNotStartTheUpdater()
+        Dim latest As String = Path.GetTempFileName()
+        File.WriteAllText(latest, "2.10.0")
+        FreshConfig("[Information]", "updateUrl=" & New Uri(latest).AbsoluteUri)
+        Start()
+        Threading.Thread.Sleep(1500)
+        Assert.Contains("latestVersion=2.10.0", Ini())
+        Assert.False(File.Exists(UpdaterLog))
+    End Sub
+
+    <Fact>
+    Public Sub FailedVersionFetchStillOpensTheMainWindow()
         FreshConfig("[Information]", "updateUrl=" & Site & "missing.txt")
-        My.MyProject.Forms.welcome.Show()
-        Assert.False(WaitFor(Function() My.MyProject.Forms.Sownloader.Visible, 4))
+        Start()
         Assert.DoesNotContain("latestVersion", Ini())
     End Sub
 

@@ -38,9 +38,9 @@ Public Class welcome
     End Sub
 
     Private Sub currentversion_DownloadString_Client_DownloadCompleted(ByVal sender As Object, ByVal e As System.Net.DownloadStringCompletedEventArgs)
-        ' On a failed download the timer is never enabled, so the main window does not open from
-        ' here.
+        ' On a failed download no version is written, and the timer still opens the main window.
         If Not e.Error Is Nothing Then
+            TimerLoad.Enabled = True
         Else
             lblStatus.Text = "Updating version information..."
             inidatei.Pfad = iniPath
@@ -76,14 +76,15 @@ Public Class welcome
             End If
 
             lblStatus.Text = "Loading..."
-            ' Versions are compared as whole numbers with the dots removed, e.g. "3.0.2" becomes
-            ' 302 and "3.1.0" becomes 310. Both strings must hold only digits and dots, or CInt
-            ' throws.
-            If CInt(Version.Replace(".", "")) < CInt(e.Result.Replace(".", "")) Then
-                Dim skipVersion As String = inidatei.WertLesen("Information", "skipVersion", "", 1024).Replace(".", "")
+            ' Versions are compared part by part as numbers, a missing part counting as 0, e.g.
+            ' "3.0.2" equals "3.0.2.0" and "2.10.0" is below "3.0.2". Both strings must hold only
+            ' digits and dots, or Parse throws.
+            Dim versionOf = Function(v As String) System.Version.Parse(String.Join(".", (v.Trim() & ".0.0.0").Split("."c).Take(4)))
+            If versionOf(Version) < versionOf(e.Result) Then
+                Dim skipVersion As String = inidatei.WertLesen("Information", "skipVersion", "", 1024)
                 ' An empty skipVersion means no release was skipped; otherwise it is compared in
-                ' the same dot-free form.
-                If skipVersion <> "" AndAlso CInt(e.Result.Replace(".", "")) = CInt(skipVersion) Then
+                ' the same way.
+                If skipVersion <> "" AndAlso versionOf(e.Result) = versionOf(skipVersion) Then
                     ' Every branch starts the timer, so the main window opens 2000 ms later.
                     TimerLoad.Enabled = True
                 Else
