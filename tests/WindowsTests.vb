@@ -96,7 +96,7 @@ Public Class WindowsTests
         settings.open_path.PerformClick()
         Reached("Explorer: " & folder & ": song.mp3")
         settings.btnCache.PerformClick()
-        Reached("rundll32: asked to clear with InetCpl.cpl,ClearMyTracksByProcess 255")
+        Reached("rundll32: asked to clear with InetCpl.cpl,ClearMyTracksByProcess 8")
     End Sub
 
     <Fact>
@@ -106,7 +106,7 @@ Public Class WindowsTests
         Dim about As Sownloader.about = My.MyProject.Forms.about
         Assert.True(about.Visible)
         Assert.Equal("3.0.2", about.lblVersion.Text)
-        Assert.Equal(main.WebBrowser.ProductName & main.WebBrowser.ProductVersion, about.lblIEEngine.Text)
+        Assert.Equal(main.WebBrowser.ProductName & " " & main.WebBrowser.ProductVersion, about.lblIEEngine.Text)
         Dim click = GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance)
         For Each pair In {Tuple.Create(about.llblWebsite, "http://www.sample-music.example"), Tuple.Create(about.LinkLabel1, "mailto:support@sample-music.example"),
                           Tuple.Create(about.llbl_twitter, "https://twitter.com/MagicPianoApp")}

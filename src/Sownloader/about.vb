@@ -10,9 +10,9 @@ Public Class about
     Private Sub about_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.btnClose.Focus()
         ' ProductName and ProductVersion describe the assembly that defines the WebBrowser
-        ' control, not this app. They are joined with no separator. Reading My.Forms.Sownloader
-        ' creates that form's default instance if it does not exist yet.
-        Me.lblIEEngine.Text = My.Forms.Sownloader.WebBrowser.ProductName & My.Forms.Sownloader.WebBrowser.ProductVersion
+        ' control, the framework that the ".NET Framework" box names, not this app. Reading
+        ' My.Forms.Sownloader creates that form's default instance if it does not exist yet.
+        Me.lblIEEngine.Text = My.Forms.Sownloader.WebBrowser.ProductName & " " & My.Forms.Sownloader.WebBrowser.ProductVersion
         Me.lblVersion.Text = version
     End Sub
 
@@ -28,9 +28,13 @@ Public Class about
     End Sub
 
     Private Sub LinkLabel1_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
-        ' The mailto link opens the default mail handler through the shell. Process.Start throws
-        ' if none is registered.
-        System.Diagnostics.Process.Start("mailto:support@sample-music.example")
+        ' The mailto link opens the default mail handler through the shell. Without one, the
+        ' address is shown instead.
+        Try
+            System.Diagnostics.Process.Start("mailto:support@sample-music.example")
+        Catch ex As Exception
+            MessageBox.Show("No mail program is set up. Please write to support@sample-music.example.", "Support", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        End Try
     End Sub
 
     Private Sub llbl_youtube_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles llbl_youtube.LinkClicked

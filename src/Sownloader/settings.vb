@@ -117,7 +117,7 @@ Public Class settings
     End Sub
 
     Private Sub btnCache_Click(sender As Object, e As EventArgs) Handles btnCache.Click
-        Process.Start("rundll32.exe", "InetCpl.cpl,ClearMyTracksByProcess 255")  ' clear IE browser cache
+        Process.Start("rundll32.exe", "InetCpl.cpl,ClearMyTracksByProcess 8")  ' clear IE browser cache
     End Sub
 End Class
 End Namespace
