@@ -14,6 +14,13 @@ Public Class DownloadTests
         Return main
     End Function
 
+    ''' <summary>A recording page of its own with this media and cover address, as a file URL.</summary>
+    Private Function OwnPage(ByVal media As String, ByVal cover As String) As String
+        Dim page As String = Path.Combine(Music, Path.GetRandomFileName() & ".html")
+        File.WriteAllText(page, "<html><body><audio src=""" & media & """></audio>" & If(cover Is Nothing, "", "<script>var r = {""cover_url"":""" & cover & """};</script>") & "</body></html>")
+        Return New Uri(page).AbsoluteUri
+    End Function
+
     Private Sub Save(ByVal main As Sownloader.Sownloader, ByVal click As Action, ByVal name As String, Optional ByVal type As Integer = 1)
         Answer(main.SaveFile, click, Path.Combine(Music, name), type, Music)
     End Sub
@@ -72,6 +79,64 @@ Public Class DownloadTests
     End Sub
 
     <Fact>
+    Public Sub VideoSavedAsM4aKeepsItsAacAudio()
+        Dim main = OpenPage("http://www.smule.com/p/125820910_74092872")
+        Save(main, AddressOf main.btnDownloadFile.PerformClick, "video.m4a", 3)
+        Assert.True(Done(main))
+        Assert.Equal("aac", Probe(Path.Combine(Music, "video.m4a"), "stream=codec_name -select_streams a"))
+    End Sub
+
+    <Fact>
+    Public Sub MediaUrlWithAQueryIsSavedUnderTheChosenName()
+        Dim main = OpenPage(OwnPage(Site & "media/all-of-me.m4a?sig=1", Site & "media/all-of-me.jpg"))
+        Save(main, AddressOf main.btnDownloadFile.PerformClick, "query.m4a")
+        Assert.True(Done(main))
+        Assert.True(HasCover(Path.Combine(Music, "query.m4a")))
+    End Sub
+
+    <Fact>
+    Public Sub PageWithoutCoverIsNotQueuedAndSaysSo()
+        Dim main = OpenPage(OwnPage(Site & "media/all-of-me.m4a", Nothing))
+        Dim shown As Boolean = False
+        Dim timer As New Timer With {.Interval = 300}
+        AddHandler timer.Tick,
+            Sub()
+                Dim box As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Modal AndAlso f.Text = "Error")
+                If box Is Nothing Then Exit Sub
+                timer.Stop()
+                shown = True
+                box.Close()
+            End Sub
+        timer.Start()
+        Save(main, AddressOf main.btnDownloadFile.PerformClick, "nocover.m4a")
+        timer.Dispose()
+        Assert.True(shown)
+        Assert.Equal(0, main.ListView1.Items.Count)
+        Assert.True(main.btnDownloadFile.Enabled And main.enter_url.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub FailedDownloadOrCoverKeepsTheItemAndGivesTheInputsBack()
+        File.Delete(LogPath)
+        Dim main = OpenPage(OwnPage(Site & "media/missing.m4a", Site & "media/all-of-me.jpg"))
+        Save(main, AddressOf main.btnDownloadFile.PerformClick, "missing.m4a")
+        Assert.True(WaitFor(Function() main.enter_url.Enabled, 30))
+        Assert.Equal(1, main.ListView1.Items.Count)
+        Assert.Contains("Download error:", File.ReadAllText(LogPath))
+        Assert.DoesNotContain("Finished download:", File.ReadAllText(LogPath))
+        main.btnEditList.PerformClick()
+        main.ListView1.Items(0).Checked = True
+        main.btnRemoveListItem.PerformClick()
+        Assert.Equal(0, main.ListView1.Items.Count)
+        Dim notMedia As String = OwnPage(Site & "version.txt", Site & "media/all-of-me.jpg")
+        Loads(main, notMedia, Sub() main.WebBrowser.Navigate(notMedia))
+        Save(main, AddressOf main.btnDownloadFile.PerformClick, "notmedia.mp3", 2)
+        Assert.True(WaitFor(Function() main.enter_url.Enabled, 30))
+        Assert.Equal(1, main.ListView1.Items.Count)
+        Assert.True(main.btnDownloadFile.Enabled And main.btnGet_url.Enabled And main.btnRemoveListItem.Enabled)
+    End Sub
+
+    <Fact>
     Public Sub AddQueuesShowListRemoveAndDownloadRunTheRestInOrder()
         Dim main = OpenPage(AllOfMe)
         Save(main, AddressOf main.btnAdd.PerformClick, "first.m4a")
@@ -86,10 +151,12 @@ Public Class DownloadTests
         main.btnRemoveListItem.PerformClick()
         Assert.Equal({Path.Combine(Music, "first.m4a"), Path.Combine(Music, "third.m4a")}, main.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
         main.btnDownloadFile.PerformClick()
+        main.btnDownloadFile.PerformClick()
         Assert.True(Done(main))
         Assert.True(main.btnRemoveListItem.Enabled And main.btnGet_url.Enabled And main.enter_url.Enabled)
         Assert.False(File.Exists(Path.Combine(Music, "second.m4a")))
         Dim log As String = File.ReadAllText(LogPath)
+        Assert.Single(Text.RegularExpressions.Regex.Matches(log, Text.RegularExpressions.Regex.Escape("Started download: http://127.0.0.1:8765/media/all-of-me.m4a to " & Path.Combine(Music, "first.m4a"))))
         Assert.True(log.IndexOf("Finished download: http://127.0.0.1:8765/media/all-of-me.m4a to " & Path.Combine(Music, "first.m4a")) <
                     log.IndexOf("Finished download: http://127.0.0.1:8765/media/all-of-me.m4a to " & Path.Combine(Music, "third.m4a")))
         main.btnEditList.PerformClick()
@@ -112,6 +179,7 @@ Public Class DownloadTests
     Public Sub Mp4TargetGetsThePlainFfmpegCall()
         Dim main = OpenPage(AllOfMe)
         Dim original As String = Queue(main, "out.mp4")
+        File.WriteAllText(Path.Combine(Music, "out.mp4"), "an older file that the save dialog agreed to replace")
         Assert.True(main.Convert())
         Assert.Equal("aac", Probe(Path.Combine(Music, "out.mp4"), "stream=codec_name"))
         Assert.False(File.Exists(original))
@@ -127,7 +195,7 @@ Public Class DownloadTests
     End Sub
 
     <Fact>
-    Public Sub MissingClearTempIsWrittenBackAndTheOriginalDeletedEitherWay()
+    Public Sub MissingClearTempIsWrittenBackAndFalseKeepsTheOriginal()
         Dim main = OpenPage(AllOfMe)
         FreshConfig("[Settings]", "default_page=" & AllOfMe)
         Dim original As String = Queue(main, "a.mp3")
@@ -139,6 +207,6 @@ Public Class DownloadTests
         original = Queue(main, "b.mp3")
         Assert.True(main.Convert())
         Assert.Equal("mp3", Probe(Path.Combine(Music, "b.mp3"), "stream=codec_name"))
-        Assert.False(File.Exists(original))
+        Assert.True(File.Exists(original))
     End Sub
 End Class

@@ -76,6 +76,18 @@ Public Class Sownloader
         Web.Dispose()
         INIDatei.Pfad = inipfad
 
+        ' A failed download is logged and stays at index 0, and the inputs come back, so it can be
+        ' started again or removed.
+        If e.Error IsNot Nothing Then
+            Dim writeerror As String = "Download error:" & vbNewLine & e.Error.Message & "--" & DateTime.Now & vbNewLine
+            My.Computer.FileSystem.WriteAllText(logpfad, writeerror, True)
+            btnDownloadFile.Enabled = True
+            btnRemoveListItem.Enabled = True
+            btnGet_url.Enabled = True
+            enter_url.Enabled = True
+            Exit Sub
+        End If
+
         ' Column 0 holds the chosen target and SubItems(3) the raw download path. When they are
         ' equal, the chosen format matches the source, so only the cover is set and ffmpeg is
         ' skipped.
@@ -98,23 +110,24 @@ Public Class Sownloader
         Else
 
             ' An item leaves the queue only when both SetCover and Convert return True. On either
-            ' failure it stays at index 0 and no further download starts.
-            If SetCover() Then
-
-                If Convert() Then
-                    ' Removed only after Convert, because Convert reads its paths from item 0.
-                    ListView1.Items.RemoveAt(0)
-                    If ListView1.Items.Count > 0 Then
-                        DownloadFile()
-                    Else
-                        My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Asterisk)
-                        btnDownloadFile.Enabled = True
-                        btnGet_url.Enabled = True
-                        btnRemoveListItem.Enabled = True
-                        enter_url.Enabled = True
-                    End If
+            ' failure it stays at index 0, no further download starts and the inputs come back.
+            If SetCover() AndAlso Convert() Then
+                ' Removed only after Convert, because Convert reads its paths from item 0.
+                ListView1.Items.RemoveAt(0)
+                If ListView1.Items.Count > 0 Then
+                    DownloadFile()
+                Else
+                    My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Asterisk)
+                    btnDownloadFile.Enabled = True
+                    btnGet_url.Enabled = True
+                    btnRemoveListItem.Enabled = True
+                    enter_url.Enabled = True
                 End If
-
+            Else
+                btnDownloadFile.Enabled = True
+                btnGet_url.Enabled = True
+                btnRemoveListItem.Enabled = True
+                enter_url.Enabled = True
             End If
 
         End If
@@ -142,14 +155,15 @@ Public Class Sownloader
                 Dim original As String = ListView1.Items(0).SubItems(3).Text
                 Dim converted As String = ListView1.Items(0).Text
                 My.Settings.SuggestedFile = converted
-                ' An .mp4 name gets a plain ffmpeg call that infers the output format from the
-                ' extension. Anything else is encoded to MP3 at 160000 bit/s with libmp3lame.
-                If (Strings.Right(My.Settings.SuggestedFile, 4) = ".mp4") Then
+                ' An .mp3 name is encoded to MP3 at 160000 bit/s with libmp3lame. Anything else
+                ' gets a plain ffmpeg call that infers the output format from the extension. -y
+                ' replaces an existing file, which the save dialog has already asked about.
+                If (Strings.Right(My.Settings.SuggestedFile, 4) <> ".mp3") Then
                     ' Both paths are wrapped in double quotes so spaces in file names survive
                     ' argument splitting.
-                    .StartInfo.Arguments = " -i " + """" + original + """" + " " + """" + converted + """"
+                    .StartInfo.Arguments = " -y -i " + """" + original + """" + " " + """" + converted + """"
                 Else
-                    .StartInfo.Arguments = "-i """ & original & """ -f mp3 -ab 160000 -acodec libmp3lame """ & converted & """"
+                    .StartInfo.Arguments = "-y -i """ & original & """ -f mp3 -ab 160000 -acodec libmp3lame """ & converted & """"
                 End If
             End With
             newProcess.Start()
@@ -158,14 +172,14 @@ Public Class Sownloader
             While Not newProcess.HasExited
             End While
             newProcess.Close()
-            ' The original download is deleted on both paths. A missing clear_temp key is only
-            ' written back as "True" first.
+            ' The original download is deleted unless clear_temp is False. A missing clear_temp key
+            ' is written back as "True" first.
             If (INIDatei.WertLesen("Settings", "clear_temp", "", 1024) = Nothing) Then
                 INIDatei.WertSchreiben("Settings", "clear_temp", "True")
                 If (My.Computer.FileSystem.FileExists(ListView1.Items(0).SubItems(3).Text)) Then
                     My.Computer.FileSystem.DeleteFile(ListView1.Items(0).SubItems(3).Text)
                 End If
-            Else
+            ElseIf CBool(INIDatei.WertLesen("Settings", "clear_temp", "", 1024)) Then
                 If (My.Computer.FileSystem.FileExists(ListView1.Items(0).SubItems(3).Text)) Then
                     My.Computer.FileSystem.DeleteFile(ListView1.Items(0).SubItems(3).Text)
                 End If
@@ -205,10 +219,13 @@ Public Class Sownloader
         INIDatei.Pfad = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Sownloader\config.ini"
         ' With items already queued, this starts the queue and does not add the current media URL.
         If ListView1.Items.Count > 0 Then
-            ' Removal is disabled while downloads run, because the completion handler always works
-            ' on item 0.
+            ' Removal and a second start are disabled while downloads run, because the completion
+            ' handler always works on item 0. A page load can enable Download again, but a queue
+            ' that is already running goes on by itself: each WebClient serves one download at a
+            ' time.
             btnRemoveListItem.Enabled = False
-            DownloadFile()
+            btnDownloadFile.Enabled = False
+            If Not (Web.IsBusy Or Web2.IsBusy) Then DownloadFile()
             Exit Sub
         End If
 
@@ -236,6 +253,12 @@ Public Class Sownloader
             WResult = SaveFile.ShowDialog
         End With
         If WResult = Windows.Forms.DialogResult.OK Then
+            ' Every queued item needs the page's cover address; a page without one is not queued.
+            If Not WebBrowser.DocumentText.Contains("""cover_url"":""") Then
+                MessageBox.Show("This page has no cover address, so its media cannot be queued.", "Error", _
+                                MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
 
 
             ' Inputs stay disabled while the queue runs so its head cannot change. The completion
@@ -245,8 +268,7 @@ Public Class Sownloader
             btnDownloadFile.Enabled = False
             btnRemoveListItem.Enabled = False
             Dim General As String = WebBrowser.DocumentText.ToString
-            ' Takes the text after the first "cover_url":" and stops at the next double quote. A
-            ' page without that key gives a one-element array, so index (1) throws.
+            ' Takes the text after the first "cover_url":" and stops at the next double quote.
             Dim ParseTitle = (General.Split(New String() {"""cover_url"":"""},
                                              StringSplitOptions.None)(1)).Split(New String() {""""},
                                                                                 StringSplitOptions.None)(CInt("0"))
@@ -261,10 +283,10 @@ Public Class Sownloader
                 .SubItems.Add(tbMediaURL.Text)
                 .SubItems.Add(ParseTitle)
                 ' Original-file path: the chosen save path minus its last 4 characters plus the
-                ' last 4 characters of the media URL. For example, "C:\Music\song.mp3" with a URL
-                ' ending ".m4a" gives "C:\Music\song.m4a". This assumes both end in a dot and a
-                ' three-letter extension.
-                .SubItems.Add(Strings.Left(SaveFile.FileName, Len(SaveFile.FileName) - 4) & Strings.Right(tbMediaURL.Text, 4))
+                ' last 4 characters of the media URL's path, without its query. For example,
+                ' "C:\Music\song.mp3" with a URL path ending ".m4a" gives "C:\Music\song.m4a". This
+                ' assumes both end in a dot and a three-letter extension.
+                .SubItems.Add(Strings.Left(SaveFile.FileName, Len(SaveFile.FileName) - 4) & Strings.Right(New Uri(tbMediaURL.Text).AbsolutePath, 4))
             End With
             'automatisches Anpassen der Spaltenbreite
             ListView1.AutoResizeColumns(ColumnHeaderAutoResizeStyle.ColumnContent)
@@ -301,6 +323,12 @@ Public Class Sownloader
             WResult = SaveFile.ShowDialog
         End With
         If WResult = Windows.Forms.DialogResult.OK Then
+            ' Every queued item needs the page's cover address; a page without one is not queued.
+            If Not WebBrowser.DocumentText.Contains("""cover_url"":""") Then
+                MessageBox.Show("This page has no cover address, so its media cannot be queued.", "Error", _
+                                MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
             Dim General As String = WebBrowser.DocumentText.ToString
             Dim ParseTitle = (General.Split(New String() {"""cover_url"":"""},
                                              StringSplitOptions.None)(1)).Split(New String() {""""},
@@ -314,7 +342,7 @@ Public Class Sownloader
             With ListView1.Items.Add(SaveFile.FileName)
                 .SubItems.Add(tbMediaURL.Text)
                 .SubItems.Add(ParseTitle)
-                .SubItems.Add(Strings.Left(SaveFile.FileName, Len(SaveFile.FileName) - 4) & Strings.Right(tbMediaURL.Text, 4))
+                .SubItems.Add(Strings.Left(SaveFile.FileName, Len(SaveFile.FileName) - 4) & Strings.Right(New Uri(tbMediaURL.Text).AbsolutePath, 4))
             End With
             'automatisches Anpassen der Spaltenbreite
             ListView1.AutoResizeColumns(ColumnHeaderAutoResizeStyle.ColumnContent)
