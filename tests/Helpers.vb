@@ -40,11 +40,19 @@ Public Module Helpers
         Dim timer As New Timer With {.Interval = 300}
         AddHandler timer.Tick,
             Sub()
+                Dim inner = Function(o As Object, n As String) o.GetType().GetField(n, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(o)
                 Dim field = Function(n As String) GetType(FileDialog).GetField(n, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dialog)
                 If Not CType(field("openSaveButton"), Button).Visible Then Exit Sub
+                ' Mono lists the folder on a thread that fails the whole run if the dialog closes first.
+                Dim lister As Threading.Thread = inner(inner(field("mwfFileView"), "vfs"), "worker")
+                If lister IsNot Nothing AndAlso lister.IsAlive Then Exit Sub
+                Dim types As ComboBox = field("fileTypeComboBox")
+                If types.SelectedIndex <> type - 1 Then
+                    types.SelectedIndex = type - 1
+                    Exit Sub
+                End If
                 timer.Stop()
                 If folder IsNot Nothing Then Assert.Equal(folder, dialog.InitialDirectory)
-                CType(field("fileTypeComboBox"), ComboBox).SelectedIndex = type - 1
                 CType(field("fileNameComboBox"), ComboBox).Text = file
                 CType(field("openSaveButton"), Button).PerformClick()
             End Sub
