@@ -6,8 +6,6 @@ Imports System.IO
 Namespace Sownloader
 Public Class Sownloader
 
-    '### START PART 1 ###
-
     Private WithEvents Web As New WebClient
     Private WithEvents Web2 As New WebClient
     Private Version As String = Application.ProductVersion
@@ -138,10 +136,6 @@ Public Class Sownloader
         Web2.Dispose()
     End Sub
 
-    '###### END PART 1 ######
-
-    '###### START PART 2 ######
-
     Public Function Convert() As Boolean
         Try
             Dim newProcess As New Process
@@ -267,21 +261,19 @@ Public Class Sownloader
             btnGet_url.Enabled = False
             btnDownloadFile.Enabled = False
             btnRemoveListItem.Enabled = False
-            Dim General As String = WebBrowser.DocumentText.ToString
+            Dim pageText As String = WebBrowser.DocumentText
             ' Takes the text after the first "cover_url":" and stops at the next double quote.
-            Dim ParseTitle = (General.Split(New String() {"""cover_url"":"""},
-                                             StringSplitOptions.None)(1)).Split(New String() {""""},
-                                                                                StringSplitOptions.None)(CInt("0"))
-            Dim checkHTTP As String = ParseTitle.Substring(0, 5)
-            If checkHTTP = "http:" Or checkHTTP = "https" Then
-                ParseTitle = ParseTitle
-            Else
-                ParseTitle = "http:" & ParseTitle
+            Dim coverUrl = (pageText.Split(New String() {"""cover_url"":"""},
+                                            StringSplitOptions.None)(1)).Split(New String() {""""},
+                                                                               StringSplitOptions.None)(0)
+            Dim checkHTTP As String = coverUrl.Substring(0, 5)
+            If Not (checkHTTP = "http:" Or checkHTTP = "https") Then
+                coverUrl = "http:" & coverUrl
             End If
 
             With ListView1.Items.Add(SaveFile.FileName)
                 .SubItems.Add(tbMediaURL.Text)
-                .SubItems.Add(ParseTitle)
+                .SubItems.Add(coverUrl)
                 ' Original-file path: the chosen save path minus its last 4 characters plus the
                 ' last 4 characters of the media URL's path, without its query. For example,
                 ' "C:\Music\song.mp3" with a URL path ending ".m4a" gives "C:\Music\song.m4a". This
@@ -329,19 +321,17 @@ Public Class Sownloader
                                 MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Exit Sub
             End If
-            Dim General As String = WebBrowser.DocumentText.ToString
-            Dim ParseTitle = (General.Split(New String() {"""cover_url"":"""},
-                                             StringSplitOptions.None)(1)).Split(New String() {""""},
-                                                                                StringSplitOptions.None)(CInt("0"))
-            Dim checkHTTP As String = ParseTitle.Substring(0, 5)
-            If checkHTTP = "http:" Or checkHTTP = "https" Then
-                ParseTitle = ParseTitle
-            Else
-                ParseTitle = "http:" & ParseTitle
+            Dim pageText As String = WebBrowser.DocumentText
+            Dim coverUrl = (pageText.Split(New String() {"""cover_url"":"""},
+                                            StringSplitOptions.None)(1)).Split(New String() {""""},
+                                                                               StringSplitOptions.None)(0)
+            Dim checkHTTP As String = coverUrl.Substring(0, 5)
+            If Not (checkHTTP = "http:" Or checkHTTP = "https") Then
+                coverUrl = "http:" & coverUrl
             End If
             With ListView1.Items.Add(SaveFile.FileName)
                 .SubItems.Add(tbMediaURL.Text)
-                .SubItems.Add(ParseTitle)
+                .SubItems.Add(coverUrl)
                 .SubItems.Add(Strings.Left(SaveFile.FileName, Len(SaveFile.FileName) - 4) & Strings.Right(New Uri(tbMediaURL.Text).AbsolutePath, 4))
             End With
             'automatisches Anpassen der Spaltenbreite
@@ -456,7 +446,7 @@ Public Class Sownloader
     ''' Fires once per loaded document and resets the reload icon to its still image; Navigating
     ''' sets the animated one.
     ''' </summary>
-    Private Sub WebBrowser_DocumentCompleted_1(ByVal sender As System.Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs) Handles WebBrowser.DocumentCompleted
+    Private Sub WebBrowser_DocumentCompleted(ByVal sender As System.Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs) Handles WebBrowser.DocumentCompleted
 
         btnReload.Image = My.Resources.ajax_loader_frozen
 
@@ -466,15 +456,12 @@ Public Class Sownloader
         ' With several media elements the last src wins, and a video element overrides an audio
         ' one. A page with none leaves the previous URL in place.
         For Each elem As HtmlElement In audio
-            Dim mediaURL As String
-            mediaURL = elem.GetAttribute("src").ToString
             ' Setting the text raises TextChanged, which enables the download and add controls.
-            tbMediaURL.Text = mediaURL
+            tbMediaURL.Text = elem.GetAttribute("src")
         Next
 
         For Each element As HtmlElement In video
-            Dim mediaURL = element.GetAttribute("src").ToString
-            tbMediaURL.Text = mediaURL
+            tbMediaURL.Text = element.GetAttribute("src")
         Next
 
         enter_url.Text = WebBrowser.Url.AbsoluteUri
@@ -664,7 +651,7 @@ Public Class Sownloader
         WebBrowser.Focus()
     End Sub
 
-    Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnForward.Click
+    Private Sub btnForward_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnForward.Click
         WebBrowser.GoForward()
         WebBrowser.Focus()
     End Sub
@@ -688,7 +675,7 @@ Public Class Sownloader
         Application.Exit()
     End Sub
 
-    Private Sub download_URL_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbMediaURL.TextChanged
+    Private Sub tbMediaURL_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbMediaURL.TextChanged
         ' Controls that need a media URL follow whether one has been found.
         If tbMediaURL.Text = Nothing Then
             CopyMediaURLToolStripMenuItem.Enabled = False
