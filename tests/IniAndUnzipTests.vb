@@ -57,7 +57,7 @@ Public Class IniAndUnzipTests
         File.WriteAllText(Path.Combine(target, "Supdater.exe"), "old")
         Dim finished As Boolean = False
         Dim unzip As New ClassUnzip(zip, target)
-        AddHandler unzip.UnzipFinishd, Sub() finished = True
+        AddHandler unzip.UnzipFinished, Sub() finished = True
         unzip.UnzipNow()
         Assert.True(finished)
         Assert.Equal("new", File.ReadAllText(Path.Combine(target, "Supdater.exe")))

@@ -4,13 +4,13 @@ Imports System.IO.Compression
 Namespace Sownloader
 ''' <summary>
 ''' Unpacks every entry of a zip file into a folder, replacing files already there, then raises
-''' UnzipFinishd.
+''' UnzipFinished.
 ''' </summary>
 Public Class ClassUnzip
     Private zipDatei As String
     Private zielOrdner As String
 
-    Public Event UnzipFinishd()
+    Public Event UnzipFinished()
 
     Public Sub New(ByVal zipFile As String, ByVal targetFolder As String)
         zipDatei = zipFile
@@ -26,7 +26,7 @@ Public Class ClassUnzip
                 If eintrag.Name <> "" Then eintrag.ExtractToFile(ziel, True)
             Next
         End Using
-        RaiseEvent UnzipFinishd()
+        RaiseEvent UnzipFinished()
     End Sub
 End Class
 End Namespace

@@ -33,7 +33,6 @@ Public Class welcome
                 Catch ex As Exception
                 End Try
             End Using
-        Else
         End If
     End Sub
 
@@ -48,18 +47,17 @@ Public Class welcome
             inidatei.WertSchreiben("Information", "latestVersion", e.Result)
 
             If Not File.Exists(Path.Combine(Application.StartupPath, "Supdater.exe")) Then
-                Dim data As Object = My.Resources.Supdater
-                File.WriteAllBytes(Path.Combine(Application.StartupPath, "Supdater.zip"), data)
+                File.WriteAllBytes(Path.Combine(Application.StartupPath, "Supdater.zip"), My.Resources.Supdater)
                 Try
                     lblStatus.Text = "Extract updater..."
                     Dim newZip As New ClassUnzip(Path.Combine(Application.StartupPath, "Supdater.zip"), Application.StartupPath)
-                    AddHandler newZip.UnzipFinishd, AddressOf Unziped
+                    AddHandler newZip.UnzipFinished, AddressOf Unzipped
                     newZip.UnzipNow()
                 Catch ex As Exception
                 End Try
             Else
-                Dim Sownloader As String = Path.Combine(Application.StartupPath, "Supdater.exe")
-                Dim datei As FileVersionInfo = FileVersionInfo.GetVersionInfo(Sownloader)
+                Dim updaterPath As String = Path.Combine(Application.StartupPath, "Supdater.exe")
+                Dim datei As FileVersionInfo = FileVersionInfo.GetVersionInfo(updaterPath)
                 Dim productversion As String = datei.ProductVersion
 
                 Dim updaterVersion As System.Version = Nothing
@@ -67,10 +65,9 @@ Public Class welcome
                 ' or is below 1.0.0.
                 If Not System.Version.TryParse(productversion, updaterVersion) OrElse updaterVersion < New System.Version(1, 0, 0) Then
                     lblStatus.Text = "Updating updater..."
-                    Dim data As Object = My.Resources.Supdater
-                    File.WriteAllBytes(Path.Combine(Application.StartupPath, "Supdater.zip"), data)
+                    File.WriteAllBytes(Path.Combine(Application.StartupPath, "Supdater.zip"), My.Resources.Supdater)
                     Dim newZip As New ClassUnzip(Path.Combine(Application.StartupPath, "Supdater.zip"), Application.StartupPath)
-                    AddHandler newZip.UnzipFinishd, AddressOf Unziped
+                    AddHandler newZip.UnzipFinished, AddressOf Unzipped
                     newZip.UnzipNow()
                 End If
             End If
@@ -102,7 +99,7 @@ Public Class welcome
         My.Forms.Sownloader.Show()
     End Sub
 
-    Private Sub Unziped()
+    Private Sub Unzipped()
         ' The zip is only a temporary copy of the embedded resource, so it is removed once
         ' extraction has finished.
         File.Delete(Path.Combine(Application.StartupPath, "Supdater.zip"))
