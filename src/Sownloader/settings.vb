@@ -23,7 +23,7 @@ Public Class settings
         If DIALOG = Windows.Forms.DialogResult.OK Then
             ' choose_path is read-only, so this dialog is the only way to change the save folder
             ' here.
-            choose_path.Text() = FolderBrowserDialog1.SelectedPath()
+            choose_path.Text = FolderBrowserDialog1.SelectedPath
         End If
     End Sub
 
